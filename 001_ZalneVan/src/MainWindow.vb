@@ -100,10 +100,6 @@ Const SPIF_UPDATEINIFILE = &H1
             ' branch below resizes it to 733×1100.
             Dim newwidth As Double = Convert.ToDouble(printingsize * ratio)
             If newwidth > 891 Then
-                ' From here PictureBox2 and mainpb share one Image object, so the RotateFlip below
-                ' also turns the picture mainpb holds.
-                Me.PictureBox2.Image = mainpb.Image
-                mainpb.Visible = False
                 If PictureBox2.Image.Width > PictureBox2.Image.Height Then
                     'vertical
                     PictureBox2.Image.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
@@ -119,8 +115,6 @@ Const SPIF_UPDATEINIFILE = &H1
                 ' Example: a 3000×3000 picture gives widths of 1100 and then 900, both over 891,
                 ' and ends in the 700 branch.
                 If newwidth > 891 Then
-                    Me.PictureBox2.Image = mainpb.Image
-                    mainpb.Visible = False
                     If PictureBox2.Image.Width > PictureBox2.Image.Height Then
                         'vertical
                         PictureBox2.Image.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
@@ -129,6 +123,9 @@ Const SPIF_UPDATEINIFILE = &H1
                     printingsize = "700"
                     size = Convert.ToDouble(printingsize)
                     newwidth = Convert.ToDouble(printingsize * ratio)
+                    Dim resized As New Bitmap(Me.PictureBox2.Image, Convert.ToInt32(newwidth), Convert.ToInt32(size))
+                    Me.PictureBox2.Image = resized
+                    Me.w = newwidth
                 Else
                     ' New Bitmap(image, w, h) makes a scaled copy; Convert.ToInt32 rounds 733.3 to
                     ' 733.
@@ -273,7 +270,8 @@ Const SPIF_UPDATEINIFILE = &H1
 
             GlobalVariables.path1 = nextImageName
             ShowImage(nextImageName, Me.mainpb)
-            Me.mainpb.ImageLocation = nextImageName
+            Dim infoa As System.IO.FileInfo = New System.IO.FileInfo(nextImageName)
+            Me.Text = "ZalneVan - " & infoa.Name
         Catch ex As Exception
             Try
 
@@ -377,7 +375,6 @@ Const SPIF_UPDATEINIFILE = &H1
         End Try
         ' Each argument is opened in turn, so with several arguments the last one stays shown.
         For Each s In My.Application.CommandLineArgs
-            Me.mainpb.ImageLocation = s
             dirpath = System.IO.Path.GetDirectoryName(s)
             imgpath = s
 
@@ -393,7 +390,7 @@ Const SPIF_UPDATEINIFILE = &H1
             GlobalVariables.path1 = s
 
             Dim fs As IO.FileStream = New IO.FileStream(s, IO.FileMode.Open, IO.FileAccess.Read)
-            Me.mainpb.Image = Image.FromStream(fs)
+            Me.mainpb.Image = New System.Drawing.Bitmap(Image.FromStream(fs))
             fs.Close()
             If mainpb.Image.Size.Height > mainpb.Size.Height Then
                 mainpb.SizeMode = PictureBoxSizeMode.Zoom
@@ -438,10 +435,11 @@ Const SPIF_UPDATEINIFILE = &H1
         Next
         Try
             ' interval.pvsf holds milliseconds as integer text. A missing or unparsable file
-            ' leaves Timer1 at its designer value of 5000.
+            ' leaves Timer1 at its designer value of 5000 and is written with it.
             Timer1.Interval = Integer.Parse(System.IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\interval.pvsf"))
 
         Catch ex As Exception
+            System.IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\interval.pvsf", "5000")
 
         End Try
      End Sub
@@ -566,7 +564,6 @@ Const SPIF_UPDATEINIFILE = &H1
             End Try
 
             If d.ShowDialog() = DialogResult.OK Then
-                Me.mainpb.ImageLocation = d.FileName
                 dirpath = System.IO.Path.GetDirectoryName(d.FileName)
                 imgpath = d.FileName
                 ' The folder is listed before the picture loads, so lst.Count below already covers
@@ -584,7 +581,7 @@ Const SPIF_UPDATEINIFILE = &H1
                 GlobalVariables.path1 = d.FileName
 
                 Dim fs As IO.FileStream = New IO.FileStream(d.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                Me.mainpb.Image = Image.FromStream(fs)
+                Me.mainpb.Image = New System.Drawing.Bitmap(Image.FromStream(fs))
                 fs.Close()
                 If mainpb.Image.Size.Height > mainpb.Size.Height Then
                     mainpb.SizeMode = PictureBoxSizeMode.Zoom
@@ -767,7 +764,7 @@ Const SPIF_UPDATEINIFILE = &H1
                 ' While a rotation save is pending, path1 is pointed back at path instead of
                 ' advancing.
                 GlobalVariables.path1 = path
-                Timer2.Stop()
+                Timer2.Start()
             Else
                 ShowNextImage()
 
@@ -976,7 +973,7 @@ Const SPIF_UPDATEINIFILE = &H1
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
         Panel9.Show()
         rotatebitmap = DirectCast(mainpb.Image, System.Drawing.Bitmap)
-        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
+        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
@@ -992,7 +989,7 @@ Const SPIF_UPDATEINIFILE = &H1
 
         Panel9.Show()
         rotatebitmap = DirectCast(mainpb.Image, System.Drawing.Bitmap)
-        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
+        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
@@ -1090,7 +1087,7 @@ Const SPIF_UPDATEINIFILE = &H1
     Private Sub RotateRightToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RotateRightToolStripMenuItem.Click
         Panel9.Show()
         rotatebitmap = DirectCast(mainpb.Image, System.Drawing.Bitmap)
-        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
+        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
@@ -1105,7 +1102,7 @@ Const SPIF_UPDATEINIFILE = &H1
     Private Sub RotateLeftToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RotateLeftToolStripMenuItem.Click
         Panel9.Show()
         rotatebitmap = DirectCast(mainpb.Image, System.Drawing.Bitmap)
-        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
+        rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
@@ -1150,7 +1147,7 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' </summary>
     Private Sub advancedb_Click(sender As Object, e As EventArgs) Handles advancedb.Click
         settingsdialog.Show()
-        settingsdialog.NumericUpDown1.Value = Integer.Parse(System.IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/interval.pvsf")) / 1000
+        settingsdialog.NumericUpDown1.Value = Integer.Parse(System.IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\interval.pvsf")) / 1000
 
     End Sub
 
