@@ -83,6 +83,10 @@ Module ViewerTests
         File.WriteAllText(broken, "no picture")
         Open(mw, broken)
         Check(messages.Count = 1 AndAlso messages(0).StartsWith("Reading image error: "), "error message: " & String.Join(";", messages))
+        messages.Clear()
+        Open(mw, Picture(NewFolder(), "d.jpe", 300, 200, ImageFormat.Jpeg))
+        Same(0, messages.Count, "error messages for a file type with no description")
+        Same("ZalneVan - d.jpe", mw.Text, "title")
     End Sub
 
     Private Sub NextAndPrevious()
@@ -93,11 +97,14 @@ Module ViewerTests
         mw.New1()
         Dim pictures = ThreePictures()
         Open(mw, pictures(0))
-        For Each expected In {"b.png", "c.bmp", "a.jpg", "b.png", "c.bmp"}
-            mw.nextbutton.PerformClick()
-            Pump(100)
-            Same("ZalneVan - " & expected, mw.Text, "after next")
-        Next
+        Using held As New FileStream(pictures(2), FileMode.Open, FileAccess.Read, FileShare.Read)
+            For Each expected In {"b.png", "c.bmp", "a.jpg", "b.png", "c.bmp"}
+                mw.nextbutton.PerformClick()
+                Pump(100)
+                Same("ZalneVan - " & expected, mw.Text, "after next")
+            Next
+            Same(New Size(400, 500), mw.mainpb.Image.Size, "a picture that another program reads")
+        End Using
         mw.prevbutton.PerformClick()
         Pump(100)
         Same("ZalneVan - b.png", mw.Text, "after previous")
@@ -118,6 +125,7 @@ Module ViewerTests
         WaitFor(Function() Not mw.Panel9.Visible, "the save after ROTATE LEFT")
         Using turned As New Bitmap(pictures(1))
             Same(New Size(200, 300), turned.Size, "file turned left")
+            Same(ImageFormat.Png, turned.RawFormat, "format kept")
             Check(turned.GetPixel(10, 290).R > 200, "the red top left corner is bottom left")
         End Using
         mw.Button2.PerformClick()

@@ -85,7 +85,9 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' </summary>
     Sub printimage()
         Try
-            Me.PictureBox2.Image = Image.FromFile(GlobalVariables.path1)
+            Using loaded As Image = Image.FromFile(GlobalVariables.path1)
+                Me.PictureBox2.Image = New Bitmap(loaded)
+            End Using
             If PictureBox2.Image.Width > PictureBox2.Image.Height Then
                 'vertical
                 PictureBox2.Image.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
@@ -295,15 +297,15 @@ Const SPIF_UPDATEINIFILE = &H1
 
 
     ''' <summary>
-    ''' Opens with FileAccess.ReadWrite, so a file that cannot be opened for writing fails here, and
-    ''' FileMode.Open throws if the file is gone. Copying into a new Bitmap gives an image that does
-    ''' not depend on fs, so fs can be closed right after.
+    ''' Opens for reading only, and FileMode.Open throws if the file is gone. Copying into a new
+    ''' Bitmap gives an image that does not depend on fs, so fs is closed right after, and also when
+    ''' the file is no picture.
     ''' </summary>
     Sub ShowImage(ByVal path1 As String, pct As PictureBox)
-        Dim fs As System.IO.FileStream = New System.IO.FileStream(path1, IO.FileMode.Open, IO.FileAccess.ReadWrite)
-        Me.mainpb.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(fs))
+        Using fs As System.IO.FileStream = New System.IO.FileStream(path1, IO.FileMode.Open, IO.FileAccess.Read)
+            Me.mainpb.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(fs))
 
-        fs.Close()
+        End Using
         ' path holds the last file ShowImage loaded; the rotation handlers and the Previous title
         ' read it.
         path = path1
@@ -320,12 +322,12 @@ Const SPIF_UPDATEINIFILE = &H1
         Dim info As System.IO.FileInfo
         info = New System.IO.FileInfo(path1)
         Dim extensionkey As String = ""
-        ' OpenSubKey returns Nothing when the extension has no key under HKEY_CLASSES_ROOT, and
-        ' GetValue on the next line then throws out of this method. Passing True asks for write
-        ' access to the key.
-        Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(info.Extension, True)
+        ' OpenSubKey returns Nothing when the extension has no key under HKEY_CLASSES_ROOT, and the
+        ' description is then left empty. The key is opened for reading only.
+        Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(info.Extension)
         ' GetValue(Nothing) reads the key's default value.
-        Dim extensiondescription As String = openextensionkey.GetValue(Nothing)
+        Dim extensiondescription As String = openextensionkey?.GetValue(Nothing)
+        openextensionkey?.Close()
         GlobalVariables.extensiondescription = "File type description: " & extensiondescription
         GlobalVariables.fifiletype = "File extension: " & info.Extension
         GlobalVariables.datecreated = "Date Created: " & info.CreationTime
@@ -389,9 +391,9 @@ Const SPIF_UPDATEINIFILE = &H1
             path = s
             GlobalVariables.path1 = s
 
-            Dim fs As IO.FileStream = New IO.FileStream(s, IO.FileMode.Open, IO.FileAccess.Read)
-            Me.mainpb.Image = New System.Drawing.Bitmap(Image.FromStream(fs))
-            fs.Close()
+            Using fs As IO.FileStream = New IO.FileStream(s, IO.FileMode.Open, IO.FileAccess.Read)
+                Me.mainpb.Image = New System.Drawing.Bitmap(Image.FromStream(fs))
+            End Using
             If mainpb.Image.Size.Height > mainpb.Size.Height Then
                 mainpb.SizeMode = PictureBoxSizeMode.Zoom
             ElseIf mainpb.Image.Size.Width > mainpb.Size.Width Then
@@ -418,8 +420,9 @@ Const SPIF_UPDATEINIFILE = &H1
             filep.Hide()
             thisimagep.Show()
             thisimageb.ForeColor = SystemColors.HotTrack
-            Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(infoa.Extension, True)
-            Dim extensiondescription As String = openextensionkey.GetValue(Nothing)
+            Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(infoa.Extension)
+            Dim extensiondescription As String = openextensionkey?.GetValue(Nothing)
+            openextensionkey?.Close()
             GlobalVariables.extensiondescription = "File type description: " & extensiondescription
             GlobalVariables.fifiletype = "File extension: " & infoa.Extension
             GlobalVariables.datecreated = "Date Created: " & infoa.CreationTime
@@ -512,8 +515,26 @@ Const SPIF_UPDATEINIFILE = &H1
 
     End Sub
     ''' <summary>
-    ''' Ends a rotation. The rotated bitmap is saved as JPEG to ROTATED.jpg in the user's
-    ''' application data folder and copied over the original path, whatever that file's extension.
+    ''' The format that a rotated picture is saved in: PNG, GIF, BMP and TIFF files keep their own,
+    ''' and any other file is saved as JPEG.
+    ''' </summary>
+    Function RotatedFormat(ByVal file As String) As ImageFormat
+        Select Case System.IO.Path.GetExtension(file).ToLower()
+            Case ".png"
+                Return ImageFormat.Png
+            Case ".gif"
+                Return ImageFormat.Gif
+            Case ".bmp"
+                Return ImageFormat.Bmp
+            Case ".tif", ".tiff"
+                Return ImageFormat.Tiff
+            Case Else
+                Return ImageFormat.Jpeg
+        End Select
+    End Function
+    ''' <summary>
+    ''' Ends a rotation. The rotated bitmap is saved to ROTATED.jpg in the user's application data
+    ''' folder, in the format that the original's extension names, and copied over the original path.
     ''' The 1000 ms delay returns control to the message loop, so the Panel9 "Saving..." overlay is
     ''' painted before this blocking work.
     ''' </summary>
@@ -521,7 +542,7 @@ Const SPIF_UPDATEINIFILE = &H1
         Timer2.Stop()
 
         ' Image.Save replaces any ROTATED.jpg left from an earlier rotation.
-        mainpb.Image.Save(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ROTATED.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        mainpb.Image.Save(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ROTATED.jpg", RotatedFormat(GlobalVariables.path1))
         mainpb.ImageLocation = ""
 
         GC.Collect()
@@ -580,9 +601,9 @@ Const SPIF_UPDATEINIFILE = &H1
                 path = d.FileName
                 GlobalVariables.path1 = d.FileName
 
-                Dim fs As IO.FileStream = New IO.FileStream(d.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                Me.mainpb.Image = New System.Drawing.Bitmap(Image.FromStream(fs))
-                fs.Close()
+                Using fs As IO.FileStream = New IO.FileStream(d.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                    Me.mainpb.Image = New System.Drawing.Bitmap(Image.FromStream(fs))
+                End Using
                 If mainpb.Image.Size.Height > mainpb.Size.Height Then
                     mainpb.SizeMode = PictureBoxSizeMode.Zoom
                 ElseIf mainpb.Image.Size.Width > mainpb.Size.Width Then
@@ -607,8 +628,9 @@ Const SPIF_UPDATEINIFILE = &H1
                 thisimagep.Show()
                 thisimageb.ForeColor = SystemColors.HotTrack
                 windowstatep.Visible = True
-                Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(infoa.Extension, True)
-                Dim extensiondescription As String = openextensionkey.GetValue(Nothing)
+                Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(infoa.Extension)
+                Dim extensiondescription As String = openextensionkey?.GetValue(Nothing)
+                openextensionkey?.Close()
                 GlobalVariables.extensiondescription = "File type description: " & extensiondescription
                 GlobalVariables.fifiletype = "File extension: " & infoa.Extension
                 GlobalVariables.datecreated = "Date Created: " & infoa.CreationTime
@@ -665,14 +687,14 @@ Const SPIF_UPDATEINIFILE = &H1
     Public done As Boolean = False
 
     Public Sub Increment()
-        Dim newOpacity As Single
+        Static newOpacity As Single
         newOpacity += 0.05
 
         Me.mainpb.Image = MainWindow.ChangeOpacity(mainpb.Image, mainpb.Image.Width, mainpb.Image.Height, newOpacity)
 
 
         SyncLock Me
-            done = (Me.Opacity >= 1)
+            done = (newOpacity >= 1)
         End SyncLock
     End Sub
     ''' <summary>
@@ -698,7 +720,7 @@ Const SPIF_UPDATEINIFILE = &H1
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Stop()
 
-        mainpb.Image.Save(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ROTATED.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        mainpb.Image.Save(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ROTATED.jpg", RotatedFormat(GlobalVariables.path1))
         mainpb.ImageLocation = ""
 
         GC.Collect()
@@ -724,8 +746,8 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' <summary>
     ''' Builds lst with one Directory.GetFiles pass per pattern, so the list is grouped by extension
     ''' in pattern order rather than sorted by name. A three-letter pattern such as *.tif also
-    ''' matches longer extensions that start with it, so a .tiff file is added twice and IndexOf
-    ''' finds its first copy.
+    ''' matches longer extensions that start with it, so files already listed are skipped and a
+    ''' .tiff file is added once.
     ''' </summary>
     Sub GetFiles(ByVal dirpath As String)
         Dim exten As String = "*.jpg;*.jpeg;*.png;*.bmp;*.tif;*.tiff;*.gif"
@@ -740,7 +762,7 @@ Const SPIF_UPDATEINIFILE = &H1
                 Throw New ArgumentException()
             End If
             dirs.Push(dirpath)
-            lst.AddRange(System.IO.Directory.GetFiles(dirpath, str, System.IO.SearchOption.TopDirectoryOnly))
+            lst.AddRange(System.IO.Directory.GetFiles(dirpath, str, System.IO.SearchOption.TopDirectoryOnly).Except(lst).ToArray())
         Next str
 
     End Sub
