@@ -56,7 +56,7 @@ Public Class MainWindow
     ''' Draws PictureBox2's image at the page origin with zero margins, so printimage has to set
     ''' PictureBox2.Image before calling Print.
     ''' </summary>
-    Private Sub prntdoc_PrintPage1(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prntdoc.PrintPage
+    Private Sub prntdoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prntdoc.PrintPage
         e.PageSettings.Margins = New Printing.Margins(0, 0, 0, 0)
         e.Graphics.DrawImage(Me.PictureBox2.Image, 0, 0)
     End Sub
@@ -150,7 +150,7 @@ Const SPIF_UPDATEINIFILE = &H1
         End Try
 
     End Sub
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles prevbutton.Click
+    Private Sub prevbutton_Click(sender As Object, e As EventArgs) Handles prevbutton.Click
         Try
 
             If lst Is Nothing Or lst.Count = 0 Then
@@ -199,7 +199,7 @@ Const SPIF_UPDATEINIFILE = &H1
             Me.Text = "ZalneVan - " & infoa.Name
         End Try
     End Sub
-    Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles nextbutton.Click
+    Private Sub nextbutton_Click(sender As Object, e As EventArgs) Handles nextbutton.Click
         Try
 
             If lst Is Nothing Or lst.Count = 0 Then
@@ -474,7 +474,7 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' iwfs records whether the window was already maximised, so minimiseb can restore that state.
     ''' Going through Normal before Maximized makes the maximise apply again with no border.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles maximiseb.Click
+    Private Sub maximiseb_Click(sender As Object, e As EventArgs) Handles maximiseb.Click
 
         If Me.WindowState = System.Windows.Forms.FormWindowState.Maximized Then
             iwfs = True
@@ -564,7 +564,7 @@ Const SPIF_UPDATEINIFILE = &H1
         RIS()
 
     End Sub
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As EventArgs) Handles Button22.Click
+    Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
         Dim files As New List(Of String)
 
         Dim r As IO.Stream = Nothing
@@ -657,7 +657,7 @@ Const SPIF_UPDATEINIFILE = &H1
 
 
     End Sub
-    Private Sub Button11_Click_1(sender As Object, e As EventArgs) Handles minimiseb.Click
+    Private Sub minimiseb_Click(sender As Object, e As EventArgs) Handles minimiseb.Click
         Me.FormBorderStyle = FormBorderStyle.FixedSingle
         If iwfs = True Then
             Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
@@ -937,16 +937,16 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' mainpb is docked Fill, so its size follows the window and the mode has to be rechosen on
     ''' every resize.
     ''' </summary>
-    Private Sub Form1_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub MainWindow_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         RIS()
     End Sub
-    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles deletecancelb.Click
+    Private Sub deletecancelb_Click(sender As Object, e As EventArgs) Handles deletecancelb.Click
         DELETEPANEL.Visible = False
     End Sub
     ''' <summary>
     ''' The file is removed before lst is rebuilt, and ShowNextImageadelete relies on that.
     ''' </summary>
-    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles finaldeleteb.Click
+    Private Sub finaldeleteb_Click(sender As Object, e As EventArgs) Handles finaldeleteb.Click
         System.IO.File.Delete(GlobalVariables.path1)
         ShowNextImageadelete()
         DELETEPANEL.Visible = False
@@ -972,7 +972,7 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' Only fills in the confirmation panel; the file is deleted by finaldeleteb. Size uses the
     ''' same rounding as ShowImage.
     ''' </summary>
-    Private Sub Button6_Click_1(sender As Object, e As EventArgs) Handles deleteb.Click
+    Private Sub deleteb_Click(sender As Object, e As EventArgs) Handles deleteb.Click
         Dim info As System.IO.FileInfo = New System.IO.FileInfo(GlobalVariables.path1)
 
         BLUEDELETEPANEL.Visible = True
@@ -992,7 +992,7 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' ShowImage always stores one. rotate = "yes" sends navigation during the delay through the
     ''' save path. path1 is pointed at the last shown file, which the timer then overwrites.
     ''' </summary>
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Panel9.Show()
         rotatebitmap = DirectCast(mainpb.Image, System.Drawing.Bitmap)
         rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
@@ -1007,7 +1007,7 @@ Const SPIF_UPDATEINIFILE = &H1
         Timer3.Start()
     End Sub
 
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
         Panel9.Show()
         rotatebitmap = DirectCast(mainpb.Image, System.Drawing.Bitmap)
@@ -1154,7 +1154,7 @@ Const SPIF_UPDATEINIFILE = &H1
     End Sub
 
 
-    Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ' Shows the strings cached by the last ShowImage or file open; nothing is reread here.
         fileinfodialog.Show()
         fileinfodialog.filesizelabel.Text = GlobalVariables.fisize
