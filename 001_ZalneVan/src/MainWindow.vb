@@ -260,7 +260,7 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' deleted file was last of three, index 3 throws and lst(0) is shown. If it was the only file,
     ''' lst(0) is the deleted path itself, ShowImage fails and the application restarts.
     ''' </summary>
-    Sub ShowNextImageadelete()
+    Sub ShowNextImageAfterDelete()
 
 
         Dim currentIndex As Integer = lst.IndexOf(GlobalVariables.path1)
@@ -944,11 +944,11 @@ Const SPIF_UPDATEINIFILE = &H1
         DELETEPANEL.Visible = False
     End Sub
     ''' <summary>
-    ''' The file is removed before lst is rebuilt, and ShowNextImageadelete relies on that.
+    ''' The file is removed before lst is rebuilt, and ShowNextImageAfterDelete relies on that.
     ''' </summary>
     Private Sub finaldeleteb_Click(sender As Object, e As EventArgs) Handles finaldeleteb.Click
         System.IO.File.Delete(GlobalVariables.path1)
-        ShowNextImageadelete()
+        ShowNextImageAfterDelete()
         DELETEPANEL.Visible = False
     End Sub
     Private Sub btnSet_Click(sender As Object, e As EventArgs)
