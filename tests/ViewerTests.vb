@@ -94,7 +94,7 @@ Module ViewerTests
         mw.nextbutton.PerformClick()
         Same("Please load an image.", messages.SingleOrDefault(), "message with no picture")
         File.WriteAllText(Profile("effect.pvsf"), "true")
-        mw.New1()
+        mw.ReloadSettings()
         Dim pictures = ThreePictures()
         Open(mw, pictures(0))
         Using held As New FileStream(pictures(2), FileMode.Open, FileAccess.Read, FileShare.Read)

@@ -446,7 +446,7 @@ Const SPIF_UPDATEINIFILE = &H1
 
         End Try
      End Sub
-    Public Sub New1()
+    Public Sub ReloadSettings()
 
         ' A failed parse skips RIS as well, since both are inside this Try; the effect.pvsf read
         ' below is outside it.

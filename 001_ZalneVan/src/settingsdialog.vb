@@ -9,12 +9,12 @@ Public Class settingsdialog
     End Sub
 
     ''' <summary>
-    ''' Writes both files and has the viewer read them again at once through New1.
+    ''' Writes both files and has the viewer read them again at once through ReloadSettings.
     ''' </summary>
     Private Sub savesettingsb_Click(sender As Object, e As EventArgs) Handles savesettingsb.Click
         System.IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\interval.pvsf", Convert.ToInt32(NumericUpDown1.Value * 1000).ToString)
         System.IO.File.WriteAllText(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\effect.pvsf", If(effectcheckbox.Checked, "true", "false"))
-        MainWindow.New1()
+        MainWindow.ReloadSettings()
         Me.Close()
     End Sub
 End Class
