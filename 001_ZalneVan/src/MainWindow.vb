@@ -100,7 +100,7 @@ Const SPIF_UPDATEINIFILE = &H1
             ' printingsize is a String, and VB converts it to Double for the product. Example: a
             ' 2000×3000 picture has ratio 0.667, so newwidth is 733, which fits, and the Else
             ' branch below resizes it to 733×1100.
-            Dim newwidth As Double = Convert.ToDouble(printingsize * ratio)
+            Dim newwidth As Double = printingsize * ratio
             If newwidth > 891 Then
                 If PictureBox2.Image.Width > PictureBox2.Image.Height Then
                     'vertical
@@ -112,7 +112,7 @@ Const SPIF_UPDATEINIFILE = &H1
                 Me.w = Me.PictureBox2.Image.Size.Width
                 size = Convert.ToDouble(printingsize)
                 ratio = Me.PictureBox2.Image.Width / Me.PictureBox2.Image.Height
-                newwidth = Convert.ToDouble(printingsize * ratio)
+                newwidth = printingsize * ratio
 
                 ' Example: a 3000×3000 picture gives widths of 1100 and then 900, both over 891,
                 ' and ends in the 700 branch.
@@ -124,7 +124,7 @@ Const SPIF_UPDATEINIFILE = &H1
                     End If
                     printingsize = "700"
                     size = Convert.ToDouble(printingsize)
-                    newwidth = Convert.ToDouble(printingsize * ratio)
+                    newwidth = printingsize * ratio
                     Dim resized As New Bitmap(Me.PictureBox2.Image, Convert.ToInt32(newwidth), Convert.ToInt32(size))
                     Me.PictureBox2.Image = resized
                     Me.w = newwidth
@@ -321,7 +321,6 @@ Const SPIF_UPDATEINIFILE = &H1
         End If
         Dim info As System.IO.FileInfo
         info = New System.IO.FileInfo(path1)
-        Dim extensionkey As String = ""
         ' OpenSubKey returns Nothing when the extension has no key under HKEY_CLASSES_ROOT, and the
         ' description is then left empty. The key is opened for reading only.
         Dim openextensionkey As RegistryKey = Registry.ClassesRoot.OpenSubKey(info.Extension)
@@ -404,7 +403,6 @@ Const SPIF_UPDATEINIFILE = &H1
 
 
             Dim infoa As IO.FileInfo = New System.IO.FileInfo(GlobalVariables.path1)
-            Dim extensionkey As String = ""
             ' With one picture in the folder there is nothing to move to, so both arrows are
             ' disabled.
             If lst.Count = 1 Then
@@ -503,8 +501,6 @@ Const SPIF_UPDATEINIFILE = &H1
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
-        Dim dt As String = GlobalVariables.path1
-
         info = Nothing
 
         GlobalVariables.path1 = path
@@ -565,9 +561,6 @@ Const SPIF_UPDATEINIFILE = &H1
 
     End Sub
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
-        Dim files As New List(Of String)
-
-        Dim r As IO.Stream = Nothing
         Dim d As New OpenFileDialog
 
         Try
@@ -614,7 +607,6 @@ Const SPIF_UPDATEINIFILE = &H1
 
 
                 Dim infoa As IO.FileInfo = New System.IO.FileInfo(GlobalVariables.path1)
-                Dim extensionkey As String = ""
                 If lst.Count = 1 Then
 
                     prevbutton.Enabled = False
@@ -647,12 +639,7 @@ Const SPIF_UPDATEINIFILE = &H1
             End If
 
         Catch Ex As Exception
-            Dim icon As New MessageBoxIcon
             MessageBox.Show("An error was occured when we tried to open your image. Please check the image file to be valid (for example, that it wasn't opened from a corrupted memory stick). The error details: " & Ex.Message & " We're sorry.", "Reading image error", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-        Finally
-            If Not r Is Nothing Then
-                r.Close()
-            End If
         End Try
 
 
@@ -754,14 +741,11 @@ Const SPIF_UPDATEINIFILE = &H1
         Dim ext() As String = exten.Split(New [Char]() {";"c})
         lst.Clear()
         For Each str As String In ext
-            Dim dirs As New System.Collections.Generic.Stack(Of String)(20)
-
             ' This check runs after lst.Clear, so a missing folder leaves lst empty when the
             ' ArgumentException reaches the caller.
             If Not System.IO.Directory.Exists(dirpath) Then
                 Throw New ArgumentException()
             End If
-            dirs.Push(dirpath)
             lst.AddRange(System.IO.Directory.GetFiles(dirpath, str, System.IO.SearchOption.TopDirectoryOnly).Except(lst).ToArray())
         Next str
 
@@ -999,8 +983,6 @@ Const SPIF_UPDATEINIFILE = &H1
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
-        Dim dt As String = GlobalVariables.path1
-
         info = Nothing
 
         GlobalVariables.path1 = path
@@ -1015,8 +997,6 @@ Const SPIF_UPDATEINIFILE = &H1
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
-        Dim dt As String = GlobalVariables.path1
-
         info = Nothing
 
         GlobalVariables.path1 = path
@@ -1028,12 +1008,6 @@ Const SPIF_UPDATEINIFILE = &H1
     ''' Delete is disabled while the slideshow runs and enabled again when it stops.
     ''' </summary>
     Private Sub slideshowb_Click(sender As Object, e As EventArgs) Handles slideshowb.Click
-        Try
-
-        Catch ex As Exception
-
-        End Try
-
 
         If Timer1.Enabled = True Then
 
@@ -1079,12 +1053,6 @@ Const SPIF_UPDATEINIFILE = &H1
 
 
     Private Sub StartSlideshowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StartSlideshowToolStripMenuItem.Click
-        Try
-
-        Catch ex As Exception
-
-        End Try
-
         If Timer1.Enabled = True Then
 
             Timer1.Stop()
@@ -1113,8 +1081,6 @@ Const SPIF_UPDATEINIFILE = &H1
         mainpb.Image = mainpb.Image
         rotate = "yes"
 
-        Dim dt As String = GlobalVariables.path1
-
         info = Nothing
 
         GlobalVariables.path1 = path
@@ -1127,8 +1093,6 @@ Const SPIF_UPDATEINIFILE = &H1
         rotatebitmap.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
         mainpb.Image = mainpb.Image
         rotate = "yes"
-
-        Dim dt As String = GlobalVariables.path1
 
         info = Nothing
 
